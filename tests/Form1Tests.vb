@@ -1,0 +1,25 @@
+Public Class Form1Tests
+    ' Runs Form1 as the program's start does; whenShown acts on the shown window, which is then closed.
+    Private Shared Function Run(ByVal whenShown As Action(Of Form1)) As Form1
+        Dim form As New Form1()
+        AddHandler form.Shown, Sub()
+                                   whenShown(form)
+                                   form.Close()
+                               End Sub
+        Application.Run(form)
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub StartShowsTestPageAndCloseReleasesBrowser()
+        Dim address As String = Nothing, firstForm As Object = Nothing
+        Dim form As Form1 = Run(Sub(shown)
+                                    address = shown.webBrowser.Lines(0)
+                                    firstForm = shown.webBrowser.Document.Forms(0)
+                                End Sub)
+        Assert.Equal(New Uri(Application.StartupPath & "/test.htm").AbsoluteUri, address)
+        Assert.NotNull(firstForm.Elements("field1"))
+        Assert.NotNull(firstForm.Elements("field2"))
+        Assert.Null(form.webBrowser)
+    End Sub
+End Class
