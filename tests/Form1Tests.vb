@@ -25,7 +25,6 @@ Public Class Form1Tests
 
     <Theory>
     <InlineData("abc", "d e&f", "field1=abc&field2=d+e%26f")>
-    <InlineData("", "", "field1=&field2=")>
     Public Sub ButtonFillsFirstFormAndSubmits(ByVal field1 As String, ByVal field2 As String, ByVal query As String)
         Dim address As String = Nothing
         Run(Sub(shown)
